@@ -1,0 +1,124 @@
+Imports System.Reflection
+Imports System.Threading
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs OBRAVEL as a user does: starts it as its Main does, presses its buttons and answers the
+''' message boxes and questions it shows. Each test class that inherits it gets a program of its
+''' own, closed when the test ends.
+''' </summary>
+Public MustInherit Class Driver
+    Implements IDisposable
+
+    ''' <summary>The module stand-in's line, which stubs/module.sh starts.</summary>
+    Public Const Port As String = "/dev/ttyUSB0"
+
+    Protected Main As Main
+    ''' <summary>The texts of the message boxes shown while the last button was pressed.</summary>
+    Protected Shown As New List(Of String)
+    ''' <summary>What the next Yes/No question is answered.</summary>
+    Protected Answer As DialogResult = DialogResult.Yes
+
+    Public Sub New()
+        Main = Start()
+    End Sub
+
+    ''' <summary>Starts the program on a thread of its own, as its Main does, and returns its window.</summary>
+    Protected Shared Function Start() As Main
+        Dim t As New Thread(Sub() My.Application.Run(New String() {}))
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        Return WaitFor(Of Main)()
+    End Function
+
+    Protected Shared Function WaitFor(Of T As Form)() As T
+        For i = 1 To 200
+            Try
+                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                If f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible Then Return f
+            Catch ex As InvalidOperationException ' the list changed while it was read
+            End Try
+            Thread.Sleep(50)
+        Next
+        Throw New TimeoutException(GetType(T).Name & " did not open")
+    End Function
+
+    ''' <summary>Runs an action on the program's thread.</summary>
+    Protected Sub Ui(ByVal action As Action)
+        Main.EndInvoke(Post(Main, action))
+    End Sub
+
+    Protected Function Ui(Of T)(ByVal value As Func(Of T)) As T
+        Return CType(Main.EndInvoke(Post(Main, value)), T)
+    End Function
+
+    ''' <summary>
+    ''' Queues a call on the program's thread without the test thread's context, so that the
+    ''' default instances (My.Forms) it reads are the program's own.
+    ''' </summary>
+    Private Shared Function Post(ByVal control As Control, ByVal method As [Delegate]) As IAsyncResult
+        Using ExecutionContext.SuppressFlow()
+            Return control.BeginInvoke(method)
+        End Using
+    End Function
+
+    ''' <summary>Presses a button and answers every message box until its handler returns.</summary>
+    Protected Function Press(ByVal button As Button) As List(Of String)
+        Shown.Clear()
+        Dim done = Post(button, New Action(AddressOf button.PerformClick))
+        Do Until done.IsCompleted
+            Try
+                Main.EndInvoke(Post(Main, New Action(AddressOf Reply)))
+            Catch ex As Exception When TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is InvalidOperationException
+            End Try
+            Thread.Sleep(30)
+        Loop
+        Return Shown
+    End Function
+
+    Private Sub Reply()
+        For Each f In Application.OpenForms.OfType(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = If(f.Controls.Count > 1, Answer, DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Presses a button that opens a dialog and returns the dialog once it shows.</summary>
+    Protected Function Open(Of T As Form)(ByVal button As Button) As T
+        Post(button, New Action(AddressOf button.PerformClick))
+        Return WaitFor(Of T)()
+    End Function
+
+    ''' <summary>Chooses a port and presses 開啟通訊埠.</summary>
+    Protected Function OpenPort(Optional ByVal name As String = Port) As List(Of String)
+        Ui(Sub() Main.cboCom.Text = name)
+        Return Press(Main.btnRun)
+    End Function
+
+    ''' <summary>Closes the port and every window, as 關閉通訊埠 and 離開 do.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Main.IsDisposed Then Return
+        Ui(Sub()
+               For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x IsNot Main).ToList()
+                   f.Close()
+               Next
+           End Sub)
+        If Main.btnStop.Enabled Then Press(Main.btnStop)
+        Quit()
+    End Sub
+
+    ''' <summary>Presses 離開 and waits until the program has ended.</summary>
+    Protected Sub Quit()
+        Press(Main.btnExit)
+        For i = 1 To 100
+            If Main.IsDisposed Then Return
+            Thread.Sleep(50)
+        Next
+    End Sub
+
+End Class
