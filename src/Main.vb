@@ -96,7 +96,7 @@ Public Class Main
                     rsStopBit = IO.Ports.StopBits.Two
             End Select
 
-            Rs232 = New IO.Ports.SerialPort(cboCom.Text, rsSpeed, rsParity, 8, rsStopBit)
+            Rs232 = New IO.Ports.SerialPort(cboCom.Text, rsSpeed, rsParity, rsDataBit, rsStopBit)
             Rs232.Open()
             ' Drops bytes received before the first command, so the first reply is not mixed with
             ' stale input.

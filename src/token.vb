@@ -40,9 +40,7 @@ Public Class token
 
             For i = 1 To 10
 
-                ' Str() puts a leading space before a positive number, so this sends "AT+KEY 1?",
-                ' while write and clear join i directly, as "AT+KEY1=".
-                Rtn = SendStr("AT+KEY" & Str(i) & "?" & vbCrLf, 1000, 10)
+                Rtn = SendStr("AT+KEY" & i & "?" & vbCrLf, 1000, 10)
 
                 ' An empty reply from SendStr is reported as a timeout.
                 If Rtn.Length > 0 Then
@@ -158,7 +156,9 @@ Public Class token
 
                     Bar.Value = i
 
-                    Grid.Rows(i - 1).Cells("dgvToken").Value = ""
+                    If i <= Grid.RowCount Then
+                        Grid.Rows(i - 1).Cells("dgvToken").Value = ""
+                    End If
 
                     Str = SendStr("AT+KEY" & i & "=" & vbCrLf, 1000, 10)
 
