@@ -15,6 +15,21 @@ Public MustInherit Class Driver
     ''' <summary>The module stand-in's line, which stubs/module.sh starts.</summary>
     Public Const Port As String = "/dev/ttyUSB0"
 
+    ''' <summary>
+    ''' Two lines with no module on them, for the error paths: nothing answers on Silent, and on
+    ''' Echo every command comes back as its reply. Each is held open, so that closing the port
+    ''' does not end it.
+    ''' </summary>
+    Public Const Silent As String = "/dev/ttyUSB8", Echo As String = "/dev/ttyUSB9"
+
+    Shared Sub New()
+        Process.Start("sh", "-c ""pkill -f '^socat pty,raw,echo=0,link=/dev/ttyUSB[89]'; " &
+            "socat pty,raw,echo=0,link=" & Silent & " EXEC:'sleep infinity' & " &
+            "socat pty,raw,echo=0,link=" & Echo & " EXEC:cat & " &
+            "while [ ! -e " & Silent & " ] || [ ! -e " & Echo & " ]; do sleep 0.1; done; " &
+            "sleep infinity < " & Silent & " & sleep infinity < " & Echo & " &""").WaitForExit()
+    End Sub
+
     Protected Main As Main
     ''' <summary>The texts of the message boxes shown while the last button was pressed.</summary>
     Protected Shown As New List(Of String)
@@ -27,17 +42,19 @@ Public MustInherit Class Driver
 
     ''' <summary>Starts the program on a thread of its own, as its Main does, and returns its window.</summary>
     Protected Shared Function Start() As Main
+        Dim before = Application.OpenForms.OfType(Of Main)().ToList()
         Dim t As New Thread(Sub() My.Application.Run(New String() {}))
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
-        Return WaitFor(Of Main)()
+        Return WaitFor(Of Main)(before)
     End Function
 
-    Protected Shared Function WaitFor(Of T As Form)() As T
+    Protected Shared Function WaitFor(Of T As Form)(Optional ByVal before As List(Of Main) = Nothing) As T
+        before = If(before, New List(Of Main))
         For i = 1 To 200
             Try
-                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) Not before.Contains(TryCast(x, Main)))
                 If f IsNot Nothing AndAlso f.IsHandleCreated AndAlso f.Visible Then Return f
             Catch ex As InvalidOperationException ' the list changed while it was read
             End Try
@@ -65,13 +82,29 @@ Public MustInherit Class Driver
         End Using
     End Function
 
-    ''' <summary>Presses a button and answers every message box until its handler returns.</summary>
-    Protected Function Press(ByVal button As Button) As List(Of String)
+    ''' <summary>
+    ''' Presses a button and answers every message box until its handler returns; a file dialog is
+    ''' given the file named here.
+    ''' </summary>
+    Protected Function Press(ByVal button As Button, Optional ByVal file As String = Nothing) As List(Of String)
+        Return Finish(Begin(button), file)
+    End Function
+
+    ''' <summary>Runs an action on the program's thread and answers what it shows until it returns.</summary>
+    Protected Function Act(ByVal action As Action, Optional ByVal file As String = Nothing) As List(Of String)
+        Return Finish(Post(Main, action), file)
+    End Function
+
+    ''' <summary>Presses a button and returns at once; Finish waits for its handler.</summary>
+    Protected Function Begin(ByVal button As Button) As IAsyncResult
+        Return Post(button, New Action(AddressOf button.PerformClick))
+    End Function
+
+    Protected Function Finish(ByVal done As IAsyncResult, Optional ByVal file As String = Nothing) As List(Of String)
         Shown.Clear()
-        Dim done = Post(button, New Action(AddressOf button.PerformClick))
         Do Until done.IsCompleted
             Try
-                Main.EndInvoke(Post(Main, New Action(AddressOf Reply)))
+                Main.EndInvoke(Post(Main, New Action(Sub() Reply(file))))
             Catch ex As Exception When TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is InvalidOperationException
             End Try
             Thread.Sleep(30)
@@ -79,18 +112,21 @@ Public MustInherit Class Driver
         Return Shown
     End Function
 
-    Private Sub Reply()
-        For Each f In Application.OpenForms.OfType(Of Form)().ToList()
-            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+    Private Sub Reply(ByVal file As String)
+        For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
                 Shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(f.Controls.Count > 1, Answer, DialogResult.OK)
+            ElseIf f.GetType().Name = "DialogForm" Then
+                f.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.Contains("*")).Text = file
+                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
             End If
         Next
     End Sub
 
     ''' <summary>Presses a button that opens a dialog and returns the dialog once it shows.</summary>
     Protected Function Open(Of T As Form)(ByVal button As Button) As T
-        Post(button, New Action(AddressOf button.PerformClick))
+        Begin(button)
         Return WaitFor(Of T)()
     End Function
 
