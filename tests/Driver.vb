@@ -23,7 +23,8 @@ Public MustInherit Class Driver
     Public Const Silent As String = "/dev/ttyUSB8", Echo As String = "/dev/ttyUSB9"
 
     Shared Sub New()
-        Process.Start("sh", "-c ""pkill -f '^socat pty,raw,echo=0,link=/dev/ttyUSB[89]'; " &
+        Dim earlier = "'^socat pty,raw,echo=0,link=/dev/ttyUSB[89]'"
+        Process.Start("sh", "-c ""pkill -f " & earlier & "; while pgrep -f " & earlier & " >/dev/null; do sleep 0.1; done; " &
             "socat pty,raw,echo=0,link=" & Silent & " EXEC:'sleep infinity' & " &
             "socat pty,raw,echo=0,link=" & Echo & " EXEC:cat & " &
             "while [ ! -e " & Silent & " ] || [ ! -e " & Echo & " ]; do sleep 0.1; done; " &

@@ -1,0 +1,96 @@
+Imports System.IO
+Imports Xunit
+
+Public Class MessageTests
+    Inherits Driver
+
+    Private Function Editor(Optional ByVal line As String = Port) As message
+        OpenPort(line)
+        Ui(Sub() Main.rdoRCP1.Checked = True)
+        Return Open(Of message)(Main.btnMsg)
+    End Function
+
+    Private Function Rows(ByVal f As message) As String()
+        Return Ui(Function() f.Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("dgvMsg").Value)).ToArray())
+    End Function
+
+    Private Sub Fill(ByVal f As message, ByVal ParamArray texts() As String)
+        Ui(Sub()
+               For i = 0 To f.Grid.RowCount - 1
+                   f.Grid.Rows(i).Cells("dgvMsg").Value = If(i < texts.Length, texts(i), "訊息" & (i + 1))
+               Next
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub MessagesWrittenAreReadBackAndClearedWithABackup()
+        Dim f = Editor()
+        Fill(f)
+        Dim written = Rows(f)
+        Assert.Equal({"全部【訊息】將寫入模組 !!", "訊息100筆寫入完畢 !!"}, Press(f.btnWrite))
+        Ui(Sub() f.Grid.Rows.Clear())
+        Assert.Equal({"讀取訊息完畢 !!"}, Press(f.btnRead))
+        Assert.Equal(written, Rows(f))
+
+        Assert.Equal({"清除模組所有訊息 !!", "訊息清除完畢 !!"}, Press(f.btnClear))
+        Assert.Equal(String.Join(vbCrLf, written), File.ReadAllText("Message.bak"))
+        Press(f.btnRead)
+        Assert.All(Rows(f), Sub(r) Assert.Equal("", r))
+    End Sub
+
+    <Fact>
+    Sub WriteRefusesAMessageOver199Utf8Bytes()
+        Dim f = Editor()
+        Dim longest = New String("字"c, 66) & "a"
+        Fill(f, longest, longest & "b")
+        Assert.Equal({"全部【訊息】將寫入模組 !!", "『訊息 2』轉 UTF-8 不可以超出 200 個字元 !!"}, Press(f.btnWrite))
+        Fill(f, longest)
+        Assert.Equal("訊息100筆寫入完畢 !!", Press(f.btnWrite).Last())
+        Press(f.btnRead)
+        Assert.Equal(longest, Rows(f)(0))
+    End Sub
+
+    <Fact>
+    Sub StopEndsARead()
+        Dim f = Editor()
+        Dim reading = Begin(f.btnRead)
+        Do While Ui(Function() f.Grid.RowCount) < 3
+            Threading.Thread.Sleep(20)
+        Loop
+        Press(f.btnStop)
+        Assert.Empty(Finish(reading))
+        Assert.InRange(Ui(Function() f.Grid.RowCount), 3, 99)
+    End Sub
+
+    <Fact>
+    Sub ImportTakesAtMostAHundredMessages()
+        Dim f = Editor()
+        Dim file = Path.GetTempFileName() & ".txt"
+        IO.File.WriteAllLines(file, Enumerable.Range(1, 101).Select(Function(i) "m" & i))
+        Assert.Equal({"匯入訊息，不可以超過100筆 !!"}, Press(f.btnImport, file))
+        Assert.Equal(100, Ui(Function() f.Grid.RowCount))
+    End Sub
+
+    <Fact>
+    Sub ExportThenImportGivesTheSameRows()
+        Dim f = Editor()
+        Fill(f, "第一", "second")
+        Dim exported = Rows(f)
+        Dim file = Path.GetTempFileName() & ".txt"
+        Press(f.btnExport, file)
+        Ui(Sub() f.Grid.Rows.Clear())
+        Assert.Equal({"匯入訊息100筆 !!"}, Press(f.btnImport, file))
+        Assert.Equal(exported, Rows(f))
+    End Sub
+
+    <Fact>
+    Sub ReadReportsATimeout()
+        Assert.Equal({"通訊愈時 !!"}, Press(Editor(Silent).btnRead))
+    End Sub
+
+    <Fact>
+    Sub ReadReportsAnIncorrectReply()
+        Assert.Equal({"通訊回應不正確 !!"}, Press(Editor(Echo).btnRead))
+    End Sub
+
+End Class
