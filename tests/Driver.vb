@@ -131,6 +131,25 @@ Public MustInherit Class Driver
         Return WaitFor(Of T)()
     End Function
 
+    ''' <summary>Opens the port, switches to static mode and opens the editor behind a button.</summary>
+    Protected Function OpenEditor(Of T As Form)(ByVal button As Button, ByVal line As String) As T
+        OpenPort(line)
+        Ui(Sub() Main.rdoRCP1.Checked = True)
+        Return Open(Of T)(button)
+    End Function
+
+    ''' <summary>The text column of an editor's grid.</summary>
+    Protected Function Cells(ByVal grid As DataGridView) As String()
+        Return Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
+    End Function
+
+    ''' <summary>A new .txt file holding these lines, for the editors' import and export.</summary>
+    Protected Shared Function TextFile(ByVal ParamArray lines() As String) As String
+        Dim file = IO.Path.GetTempFileName() & ".txt"
+        IO.File.WriteAllLines(file, lines)
+        Return file
+    End Function
+
     ''' <summary>Chooses a port and presses 開啟通訊埠.</summary>
     Protected Function OpenPort(Optional ByVal name As String = Port) As List(Of String)
         Ui(Sub() Main.cboCom.Text = name)

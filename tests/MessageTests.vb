@@ -5,13 +5,7 @@ Public Class MessageTests
     Inherits Driver
 
     Private Function Editor(Optional ByVal line As String = Port) As message
-        OpenPort(line)
-        Ui(Sub() Main.rdoRCP1.Checked = True)
-        Return Open(Of message)(Main.btnMsg)
-    End Function
-
-    Private Function Rows(ByVal f As message) As String()
-        Return Ui(Function() f.Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("dgvMsg").Value)).ToArray())
+        Return OpenEditor(Of message)(Main.btnMsg, line)
     End Function
 
     Private Sub Fill(ByVal f As message, ByVal ParamArray texts() As String)
@@ -26,16 +20,16 @@ Public Class MessageTests
     Sub MessagesWrittenAreReadBackAndClearedWithABackup()
         Dim f = Editor()
         Fill(f)
-        Dim written = Rows(f)
+        Dim written = Cells(f.Grid)
         Assert.Equal({"全部【訊息】將寫入模組 !!", "訊息100筆寫入完畢 !!"}, Press(f.btnWrite))
         Ui(Sub() f.Grid.Rows.Clear())
         Assert.Equal({"讀取訊息完畢 !!"}, Press(f.btnRead))
-        Assert.Equal(written, Rows(f))
+        Assert.Equal(written, Cells(f.Grid))
 
         Assert.Equal({"清除模組所有訊息 !!", "訊息清除完畢 !!"}, Press(f.btnClear))
         Assert.Equal(String.Join(vbCrLf, written), File.ReadAllText("Message.bak"))
         Press(f.btnRead)
-        Assert.All(Rows(f), Sub(r) Assert.Equal("", r))
+        Assert.All(Cells(f.Grid), Sub(r) Assert.Equal("", r))
     End Sub
 
     <Fact>
@@ -47,7 +41,7 @@ Public Class MessageTests
         Fill(f, longest)
         Assert.Equal("訊息100筆寫入完畢 !!", Press(f.btnWrite).Last())
         Press(f.btnRead)
-        Assert.Equal(longest, Rows(f)(0))
+        Assert.Equal(longest, Cells(f.Grid)(0))
     End Sub
 
     <Fact>
@@ -65,9 +59,7 @@ Public Class MessageTests
     <Fact>
     Sub ImportTakesAtMostAHundredMessages()
         Dim f = Editor()
-        Dim file = Path.GetTempFileName() & ".txt"
-        IO.File.WriteAllLines(file, Enumerable.Range(1, 101).Select(Function(i) "m" & i))
-        Assert.Equal({"匯入訊息，不可以超過100筆 !!"}, Press(f.btnImport, file))
+        Assert.Equal({"匯入訊息，不可以超過100筆 !!"}, Press(f.btnImport, TextFile(Enumerable.Range(1, 101).Select(Function(i) "m" & i).ToArray())))
         Assert.Equal(100, Ui(Function() f.Grid.RowCount))
     End Sub
 
@@ -75,12 +67,12 @@ Public Class MessageTests
     Sub ExportThenImportGivesTheSameRows()
         Dim f = Editor()
         Fill(f, "第一", "second")
-        Dim exported = Rows(f)
-        Dim file = Path.GetTempFileName() & ".txt"
+        Dim exported = Cells(f.Grid)
+        Dim file = IO.Path.GetTempFileName() & ".txt"
         Press(f.btnExport, file)
         Ui(Sub() f.Grid.Rows.Clear())
         Assert.Equal({"匯入訊息100筆 !!"}, Press(f.btnImport, file))
-        Assert.Equal(exported, Rows(f))
+        Assert.Equal(exported, Cells(f.Grid))
     End Sub
 
     <Fact>
