@@ -143,7 +143,7 @@ Public MustInherit Class Driver
         Return Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
     End Function
 
-    ''' <summary>A new .txt file holding these lines, for the editors' import and export.</summary>
+    ''' <summary>A new .txt file holding these lines, for the editors' import.</summary>
     Protected Shared Function TextFile(ByVal ParamArray lines() As String) As String
         Dim file = IO.Path.GetTempFileName() & ".txt"
         IO.File.WriteAllLines(file, lines)
