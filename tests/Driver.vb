@@ -143,6 +143,22 @@ Public MustInherit Class Driver
         Return Ui(Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)).ToArray())
     End Function
 
+    ''' <summary>Whether a cell's text is on screen: dark pixels in the cell as the grid draws it.</summary>
+    Protected Function Drawn(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer) As Boolean
+        Return Ui(Function()
+                      Dim r = grid.GetCellDisplayRectangle(column, row, False)
+                      Using b As New Drawing.Bitmap(grid.Width, grid.Height)
+                          grid.DrawToBitmap(b, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+                          For x = r.Left To r.Right - 1
+                              For y = r.Top To r.Bottom - 1
+                                  If b.GetPixel(x, y).GetBrightness() < 0.3 Then Return True
+                              Next
+                          Next
+                      End Using
+                      Return False
+                  End Function)
+    End Function
+
     ''' <summary>A new .txt file holding these lines, for the editors' import.</summary>
     Protected Shared Function TextFile(ByVal ParamArray lines() As String) As String
         Dim file = IO.Path.GetTempFileName() & ".txt"

@@ -25,6 +25,7 @@ Public Class MessageTests
         Ui(Sub() f.Grid.Rows.Clear())
         Assert.Equal({"讀取訊息完畢 !!"}, Press(f.btnRead))
         Assert.Equal(written, Cells(f.Grid))
+        Assert.True(Drawn(f.Grid, 0, 1) AndAlso Drawn(f.Grid, 1, 1), "編號 2 and 訊息2 are not drawn")
 
         Assert.Equal({"清除模組所有訊息 !!", "訊息清除完畢 !!"}, Press(f.btnClear))
         Assert.Equal(String.Join(vbCrLf, written), File.ReadAllText("Message.bak"))
