@@ -58,6 +58,7 @@ Public Class Main
         ' 關於視窗
         Dim aboutForm As New About
         aboutForm.ShowDialog()
+        aboutForm.Dispose()
     End Sub
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()  ' 離開程式
@@ -408,6 +409,7 @@ Public Class Main
         ' Tocken　設定視窗
         Dim tokenForm As New token
         tokenForm.ShowDialog()
+        tokenForm.Dispose()
 
     End Sub
 
@@ -415,12 +417,14 @@ Public Class Main
         ' 訊息內容設定
         Dim msg As New message
         msg.ShowDialog()
+        msg.Dispose()
     End Sub
 
     Private Sub btnTest_Click(sender As Object, e As EventArgs) Handles btnTest.Click
         ' 測試視窗
         Dim testForm As New Test
         testForm.ShowDialog()
+        testForm.Dispose()
     End Sub
 
     ''' <summary>

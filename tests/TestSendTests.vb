@@ -23,7 +23,9 @@ Public Class TestSendTests
         Assert.Equal({"LINE 發送完成 !!"}, Send(f, " " & key & " ", "測試 hello"))
         Assert.EndsWith(key & ": 測試 hello", File.ReadAllLines(Sent).Last())
         Press(f.btnExit)
+        Dim closed = f
         f = Open(Of Test)(Main.btnTest)
+        Assert.True(closed.IsDisposed)
         Assert.Equal(key & "|測試 hello", Ui(Function() f.txtKey.Text & "|" & f.txtMsg.Text))
     End Sub
 
