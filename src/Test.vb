@@ -35,7 +35,7 @@ Public Class Test
             Bins = Encoding.UTF8.GetBytes(txtMsg.Text.Trim)
             ' The limit is on UTF-8 bytes, not characters. A CJK character takes 3 bytes, so 66 of
             ' them (198 bytes) pass and 67 (201 bytes) fail.
-            If Bins.Length > 199 Then
+            If Bins.Length > 200 Then
                 MessageBox.Show("『訊息』轉 UTF-8 不可以超出 200 個字元 !!", "LINE 發送", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If

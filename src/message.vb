@@ -33,6 +33,7 @@ Public Class message
             Grid.Rows.Clear()
             Bar.Value = 0
             Bar.Visible = True
+            rsStop = False
             btnStop.Visible = True
             ' Focus moves to Stop so the keyboard acts on it during the transfer.
             btnStop.Focus()
@@ -99,13 +100,14 @@ Public Class message
                     ' stops the write before any message reaches the module. The limit is in UTF-8
                     ' bytes, not characters: 66 characters of 3 bytes each (198 bytes) pass, while
                     ' 67 (201 bytes) are rejected.
-                    If Encoding.UTF8.GetBytes(str1).Length > 199 Then
+                    If Encoding.UTF8.GetBytes(str1).Length > 200 Then
                         MessageBox.Show("『訊息 " & i + 1 & "』轉 UTF-8 不可以超出 200 個字元 !!", "寫入訊息", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If
                 Next
                 Bar.Value = 0
                 Bar.Visible = True
+                rsStop = False
                 btnStop.Visible = True
                 btnStop.Focus()
                 For i As Integer = 1 To Grid.RowCount
@@ -172,6 +174,7 @@ Public Class message
                 File.WriteAllText("Message.bak", str1)
                 Bar.Value = 0
                 Bar.Visible = True
+                rsStop = False
                 btnStop.Visible = True
                 btnStop.Focus()
                 ' All 100 module slots are cleared whatever the grid holds; only the rows that

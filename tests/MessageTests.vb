@@ -34,9 +34,9 @@ Public Class MessageTests
     End Sub
 
     <Fact>
-    Sub WriteRefusesAMessageOver199Utf8Bytes()
+    Sub WriteRefusesAMessageOver200Utf8Bytes()
         Dim f = Editor()
-        Dim longest = New String("字"c, 66) & "a"
+        Dim longest = New String("字"c, 66) & "aa"
         Fill(f, longest, longest & "b")
         Assert.Equal({"全部【訊息】將寫入模組 !!", "『訊息 2』轉 UTF-8 不可以超出 200 個字元 !!"}, Press(f.btnWrite))
         Fill(f, longest)

@@ -33,7 +33,7 @@ Public Class TestSendTests
     Sub EmptyOrTooLongInputIsRefused()
         OpenPort()
         Dim f = Open(Of Test)(Main.btnTest)
-        Dim longest = New String("字"c, 66) & "a"
+        Dim longest = New String("字"c, 66) & "aa"
         Assert.Equal({"沒有『權杖』資料 !!"}, Send(f, " ", "m"))
         Assert.Equal({"沒有『訊息』資料 !!"}, Send(f, "k", " "))
         Assert.Equal({"『訊息』轉 UTF-8 不可以超出 200 個字元 !!"}, Send(f, "k", longest & "b"))
