@@ -109,7 +109,7 @@ Public Class Main
             MessageBox.Show(ex.Message, "開啟通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub btnStop_Click_1(sender As Object, e As EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(sender As Object, e As EventArgs) Handles btnStop.Click
         Try
             If Not Rs232 Is Nothing Then
                 If Rs232.IsOpen = True Then
