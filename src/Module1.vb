@@ -11,7 +11,7 @@ Module Module1
     '-------------------------------------------------------
     Public Function SendStr(ByVal Buffer As String, ByVal TimeOut As Integer, ByVal Delay As Integer) As String
         Dim Rv As String = ""
-        Dim utc As Integer = Environment.TickCount
+        Dim startTick As Integer = Environment.TickCount
 
         ' Main.cboTime adds extra settle time to every call. Val gives 0 for text that is not a
         ' number, so the extra delay is then 0.
@@ -37,7 +37,7 @@ Module Module1
 
                 ' Keeps the window responsive while polling the port.
                 Application.DoEvents()
-            Loop While Environment.TickCount - utc <= TimeOut
+            Loop While Environment.TickCount - startTick <= TimeOut
         Catch ex As Exception
             MessageBox.Show(ex.Message, "通訊異常", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -51,7 +51,7 @@ Module Module1
     '接收到所有回應資料後繼續執行
     '-------------------------------------------------------
     Public Function Send(ByVal Buffer As Byte(), ByVal TimeOut As Integer, ByVal Delay As Integer) As String
-        Dim utc As Integer = Environment.TickCount
+        Dim startTick As Integer = Environment.TickCount
 
         Delay = Delay + CInt(Val(Main.cboTime.Text))
         Try
@@ -78,7 +78,7 @@ Module Module1
                 End If
 
                 Application.DoEvents()
-            Loop While Environment.TickCount - utc <= TimeOut
+            Loop While Environment.TickCount - startTick <= TimeOut
         Catch ex As Exception
             MessageBox.Show(ex.Message, "通訊異常", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -89,10 +89,10 @@ Module Module1
     End Function
 
     Public Sub TimeDelay(ByVal DT As Integer)
-        Dim u As Integer = Environment.TickCount
+        Dim startTick As Integer = Environment.TickCount
 
         ' A DT of zero or less returns at once.
-        Do While Environment.TickCount - u < DT
+        Do While Environment.TickCount - startTick < DT
             Application.DoEvents()
         Loop
     End Sub
