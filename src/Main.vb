@@ -19,8 +19,7 @@ Public Class Main
         ' Restores only the saved position; width and height keep their designed values.
         Me.SetBounds(My.Settings.FormX, My.Settings.FormY, Me.Width, Me.Height)
 
-        Dim myPort As Array ' COM 列表
-        myPort = IO.Ports.SerialPort.GetPortNames() ' 取得各 COM 名稱
+        Dim myPort As String() = IO.Ports.SerialPort.GetPortNames() ' 取得各 COM 名稱
         For Each str As String In myPort ' 將 COM 名稱存入陣列中
             cboCom.Items.Add(str)
         Next
@@ -136,8 +135,7 @@ Public Class Main
                     Rs232.Open()   ' Modbus 開啟
                 End If
 
-                Dim retStr As String = ""
-                retStr = SendStr("AT+RST" & vbCrLf, 1000, 10) ' 恢復出庫設定
+                Dim retStr As String = SendStr("AT+RST" & vbCrLf, 1000, 10) ' 恢復出庫設定
 
                 ' The reply must equal "OK"+CRLF exactly; any extra or missing bytes count as an
                 ' incorrect reply.
@@ -179,9 +177,7 @@ Public Class Main
         End Try
     End Sub
     Private Sub readData()
-        Dim retStr As String = ""
-
-        retStr = SendStr("AT+LIST" & vbCrLf, 1000, 10)  ' 取得所有參數
+        Dim retStr As String = SendStr("AT+LIST" & vbCrLf, 1000, 10)  ' 取得所有參數
         If retStr.Length > 0 Then
             ' Substring(0, 4) throws on a reply of 1 to 3 characters. The exception goes to
             ' btnRead_Click's Catch like any other failure in readData.
@@ -307,9 +303,7 @@ Public Class Main
             cmd = cmd & txtDNS2.Text & ","  ' DNS 伺服器
             cmd = cmd & txtHttp_Port.Text & vbCrLf  ' Http Port
 
-            Dim retStr As String = ""
-
-            retStr = SendStr(cmd, 1000, 10)
+            Dim retStr As String = SendStr(cmd, 1000, 10)
             If retStr = "OK" & vbCrLf Then
                 MessageBox.Show("參數設定完成，模組請重新開機 !!", "設定網路參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf retStr = "" Then  ' 通訊愈時
@@ -391,9 +385,7 @@ Public Class Main
             cmd = cmd & txtkeyNo_addr.Text & ","  ' Token(權杖) 編號 暫存器位址
             cmd = cmd & txtMsgNo_addr.Text & vbCrLf  ' 訊息內容 編號 暫存器位址
 
-            Dim retStr As String = ""
-
-            retStr = SendStr(cmd, 1000, 10)
+            Dim retStr As String = SendStr(cmd, 1000, 10)
             If retStr = "OK" & vbCrLf Then
                 MessageBox.Show("參數設定完成，模組請重新開機 !!", "設定 Modbus 參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf retStr = "" Then  ' 通訊愈時

@@ -25,7 +25,7 @@ Module Module1
 
             Do
                 If Rs232.BytesToRead > 0 Then
-                    Rv = Rv + Rs232.ReadExisting.ToString
+                    Rv = Rv + Rs232.ReadExisting
                     Threading.Thread.Sleep(Delay) '延遲 Delay 毫秒 (停頓 , 讓主程式不執行 , 但事件模式仍然執行)
                     ' The reply counts as complete once no new byte arrives within Delay ms. If
                     ' the reply keeps arriving, the loop ends at TimeOut and returns what was

@@ -73,9 +73,7 @@ Public Class token
 
     Private Sub btnWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrite.Click
 
-        Dim Str As String
-
-        Str = Nothing
+        Dim Str As String = Nothing
 
         Try
 
@@ -126,9 +124,7 @@ Public Class token
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
 
-        Dim Str As String
-
-        Str = Nothing
+        Dim Str As String = Nothing
 
         Try
 
@@ -201,9 +197,7 @@ Public Class token
             If SaveAsDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 Dim i As Integer
-                Dim Str As String
-
-                Str = ""
+                Dim Str As String = ""
 
                 ' Rows are joined by CrLf with none after the last, and import reads them back one
                 ' row per line.
