@@ -38,8 +38,8 @@ Public Class message
             ' Focus moves to Stop so the keyboard acts on it during the transfer.
             btnStop.Focus()
             For No As Integer = 1 To 100
-                ' Stop is checked only between commands, and the flag is reset here so the next
-                ' operation does not end at once.
+                ' Stop is checked only between commands. Read, write and clear each reset the
+                ' flag as they start, so a Stop left over from an earlier run does not end this one.
                 If rsStop = True Then
                     rsStop = False
                     Bar.Visible = False
